@@ -50,10 +50,11 @@ Public Class C1Editor
         _document = doc
         RaiseEvent DocumentChanged(Me, EventArgs.Empty)
         ' Show the document as the handlers left it.
-        If Text <> doc.OuterXml Then
+        Dim markupNow = doc.OuterXml
+        If Text <> markupNow Then
             Dim caret = SelectionStart
             _showing = True
-            Text = doc.OuterXml
+            Text = markupNow
             _showing = False
             SelectionStart = Math.Min(caret, TextLength)
         End If
