@@ -50,7 +50,7 @@ Public Class frmtab_modemailTests
     End Sub
 
     <Fact>
-    Public Sub DocumentChangeEmbedsPathsAndUrlsAndRetriesOnlyMissingFiles()
+    Public Sub DocumentChangeEmbedsPathsAndUrlsAndRetriesOnlyMissingFilesAndFailedDownloads()
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
         Dim current = Environment.CurrentDirectory
         Environment.CurrentDirectory = folder
@@ -63,15 +63,24 @@ Public Class frmtab_modemailTests
             Using form = StartForm()
                 Dim editor = CType(Find(form, "c1editor"), C1Editor)
                 Dim boxes = MessageBoxesOf(Sub() editor.Xml = "<html><body><img src=""" & Path.Combine(folder, "a.jpg") & """/><img src=""b.jpg""/>" &
-                    "<img src=""" & New Uri(Path.Combine(folder, "c.jpg")).AbsoluteUri & """/><img src=""d.jpg""/><img src=""data:image/jpg;base64,AQ==""/></body></html>")
+                    "<img src=""" & New Uri(Path.Combine(folder, "c.jpg")).AbsoluteUri & """/><img src=""d.jpg""/><img src=""data:image/jpg;base64,AQ==""/><img src=""file:///nowhere/e.jpg""/></body></html>")
                 Assert.Equal({"AQID", "BAUG", "BwgJ"}, boxes)
                 Assert.Equal("<html><body><img src=""data:image/jpg;base64,AQID"" /><img src=""data:image/jpg;base64,BAUG"" />" &
-                    "<img src=""data:image/jpg;base64,BwgJ"" /><img src=""d.jpg"" /><img src=""data:image/jpg;base64,AQ=="" /></body></html>", editor.Xml)
+                    "<img src=""data:image/jpg;base64,BwgJ"" /><img src=""d.jpg"" /><img src=""data:image/jpg;base64,AQ=="" /><img src=""file:///nowhere/e.jpg"" /></body></html>", editor.Xml)
 
                 ' On the next change only the file that was missing is read.
                 File.WriteAllBytes("d.jpg", {10, 11, 12})
                 Assert.Equal({"CgsM"}, MessageBoxesOf(Sub() editor.Xml = editor.Xml))
                 Assert.Contains("<img src=""data:image/jpg;base64,CgsM"" />", editor.Xml)
+
+                ' A document loaded from a saved file reads its relative paths from that file's folder.
+                Directory.CreateDirectory("saved")
+                File.WriteAllBytes("saved/f.jpg", {13, 14, 15})
+                File.WriteAllText("saved/page.htm", "<html><body><img src=""f.jpg""/></body></html>")
+                Dim saved As New Xml.XmlDocument()
+                saved.Load(Path.Combine(folder, "saved/page.htm"))
+                Assert.Equal({"DQ4P"}, MessageBoxesOf(Sub() form.GetType().GetMethod("ConvertAllImagesToBase64", Flags).Invoke(form, {saved})))
+                Assert.Equal("<html><body><img src=""data:image/jpg;base64,DQ4P"" /></body></html>", saved.OuterXml)
             End Using
         Finally
             Environment.CurrentDirectory = current
