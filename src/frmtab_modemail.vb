@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports System.Net
 Imports System.IO
-Imports Convert
+Imports System.Convert
 
 Public Class frmtab_modemail
     Sub New()
