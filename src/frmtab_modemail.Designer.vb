@@ -79,7 +79,7 @@ Partial Class frmtab_modemail
         '
         'c1editor
         '
-        Me.c1editor.BackColor = System.Drawing.Color.FromArgb(255, 255, 255)
+        Me.c1editor.BackColor = System.Drawing.Color.White
         Me.c1editor.Location = New System.Drawing.Point(6, 44)
         Me.c1editor.Name = "c1editor"
         Me.c1editor.Size = New System.Drawing.Size(635, 385)
