@@ -29,7 +29,7 @@ Public Class frmtab_modemail
                 End Using
             Else
                 ' a file path, get the absolute path using the folder of the saved document (its BaseURI is the file's URI)
-                src = System.IO.Path.Combine(If(doc.BaseURI = "", "", Path.GetDirectoryName(New Uri(doc.BaseURI).LocalPath)), src)
+                src = Path.Combine(If(doc.BaseURI = "", "", Path.GetDirectoryName(New Uri(doc.BaseURI).LocalPath)), src)
                 If (File.Exists(src)) Then
                     bytes = File.ReadAllBytes(src)
                 End If
