@@ -13,7 +13,7 @@ Public Class frmtab_modemail
     Private Sub ConvertAllImagesToBase64(ByVal doc As Xml.XmlDocument)
         ' Only img elements whose src is not already a data URI are picked, so images embedded on
         ' an earlier change are not read again.
-        For Each img As Xml.XmlNode In From x As Xml.XmlNode In doc.SelectNodes("//*").Cast(Of Xml.XmlNode)() Where x.Name = "img" AndAlso x.Attributes("src") IsNot Nothing AndAlso Not x.Attributes("src").Value.Contains("data:image")
+        For Each img As Xml.XmlNode In From x As Xml.XmlNode In doc.SelectNodes("//*") Where x.Name = "img" AndAlso x.Attributes("src") IsNot Nothing AndAlso Not x.Attributes("src").Value.Contains("data:image")
             Dim src = img.Attributes("src").Value
             Dim bytes As Byte() = Nothing
 
